@@ -1,0 +1,457 @@
+Imports System.IO
+Imports Utility.Core
+Imports Utility.Extension
+Imports Utility.Method
+
+Public Class frmMain
+  Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Try
+      Text = GetPackageID()
+
+      RemoveTempDirectory()
+
+      LoadFilesFromSelectedDirectoryIntoList(habitat.General.PreviousFileDirectory)
+
+      ' Must follow the load, because UnlockFormControls enables Undo and a freshly loaded folder
+      ' has nothing to undo.
+      AdjustFormAfterLoadingFolder()
+
+      txtNewFilename.Text = habitat.General.NewFilename
+
+      txtCopyTo.Text = habitat.General.CopyToDirectory
+
+      SetCopyToStatus()
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub btnSelectFolder_Click(sender As Object, e As EventArgs) Handles btnSelectFolder.Click
+    Try
+      With FolderBrowserDialog1
+        .Description = "Select Folder To Process"
+        .RootFolder = Environment.SpecialFolder.MyComputer
+        .SelectedPath = habitat.General.PreviousFileDirectory
+        .ShowNewFolderButton = False
+
+        If .ShowDialog = DialogResult.OK Then
+          ' Upper-casing catches "c:\" as well.
+          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+          habitat.General.PreviousFileDirectory = .SelectedPath
+
+          ' Saved before loading, so the chosen folder is remembered even if loading it fails.
+          Dim resultSave As ReturnStructure = SaveJsonSettings()
+          If resultSave.Success = False Then Throw New Exception(resultSave.Message)
+
+          LoadFilesFromSelectedDirectoryIntoList(.SelectedPath)
+
+          ' Same order as on load: this turns off the Undo that loading the folder enabled.
+          AdjustFormAfterLoadingFolder()
+        End If
+      End With
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub btnCopyTo_Click(sender As Object, e As EventArgs) Handles btnCopyTo.Click
+    Try
+      With FolderBrowserDialog1
+        .Description = "Select Folder To Copy Files Into"
+        .RootFolder = Environment.SpecialFolder.MyComputer
+        .SelectedPath = habitat.General.CopyToDirectory
+        .ShowNewFolderButton = False
+
+        If .ShowDialog = DialogResult.OK Then
+          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+          habitat.General.CopyToDirectory = .SelectedPath
+
+          Dim resultSave As ReturnStructure = SaveJsonSettings()
+          If resultSave.Success = False Then Throw New Exception(resultSave.Message)
+
+          txtCopyTo.Text = .SelectedPath
+          btnUndo.Enabled = False
+        End If
+      End With
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub btnRename_Click(sender As Object, e As EventArgs) Handles btnRename.Click
+    Try
+      Dim iStartingNumber As Integer = habitat.General.NumberingMethod.GetNumber()
+      Dim iLastNumberLength As Integer
+
+      If habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue Then
+        Dim dlg As New frmStartValue
+        dlg.ShowDialog(Me)
+
+        ' Cancelling aborts the whole run before any file is touched.
+        If dlg.WasCancelled Then Throw New Exception("You pressed Cancel when asked for a number to start naming files during processing." + vbCrLf + vbCrLf + "You must enter a value.")
+        ' A start value of 0 is stored as the StartAtZero method, so later runs skip this dialog.
+        If dlg.StartValue = 0 Then
+          habitat.General.NumberingMethod = NumberingStartMethod.StartAtZero
+          iStartingNumber = 0
+        Else
+          iStartingNumber = dlg.StartValue
+        End If
+
+        dlg.Dispose()
+
+        habitat.General.StartingNumber = iStartingNumber
+
+        Dim resultSave As ReturnStructure = SaveJsonSettings()
+        If resultSave.Success = False Then Throw New Exception(resultSave.Message)
+      End If
+
+      ' This is the last index, not the count; a folder holding one file gives 0 and is refused on
+      ' the next line.
+      Dim iLastNumber As Integer = lstSelectedPath.Items.Count - 1
+
+      If iLastNumber < 1 Then Throw New Exception("There are NO records in this directory to process.")
+      ' Numbers are capped at four digits: the highest number used, start plus last index, must
+      ' not exceed 9999; with a start of 9000 at most 1000 files pass.
+      If iLastNumber > (9999 - iStartingNumber) Then Throw New Exception("There are too many records to process." + vbCrLf + vbCrLf + "The maximum number of records allowed is " & 9999)
+
+      If iStartingNumber < 0 Then Throw New Exception("Your specified starting value is below zero.")
+
+      ' The padding width is the digit count of the highest number used; starting at 1 with 120
+      ' files gives 120, so the first name ends in 001.
+      iLastNumberLength = (iStartingNumber + iLastNumber).ToString.Length
+      If iLastNumberLength > 4 Then Throw New Exception("You have entered a starting number value that will exceed the maximum digits allowed.")
+
+      If lstSelectedPath.Tag.ToString.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+
+      If habitat.General.CopyNotRename Then
+        If BooleanMethods.VerifyDirectory(txtCopyTo.Text) = False Then Throw New Exception("You must select a valid folder to copy the files into.")
+        ' The copy target must differ from the source folder, compared ignoring case and a
+        ' trailing backslash.
+        If lstSelectedPath.Tag.ToString.ToUpper.RemoveTrailingBackslash = txtCopyTo.Text.ToUpper.RemoveTrailingBackslash Then Throw New Exception("You must select a valid folder to copy the files into.")
+        If txtCopyTo.Text.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+      End If
+
+      lstBefore.Items.Clear()
+      lstAfter.Items.Clear()
+
+      For i As Integer = 0 To iLastNumber
+        lstBefore.Items.Add(lstSelectedPath.Items(i))
+      Next
+
+      CreateTempDirectory()
+
+      ' The bar runs from start+1 to start+last+1 and the first loop advances it once per row;
+      ' starting at 1 with 10 files it spans 2 to 11.
+      prgStatus.Minimum = iStartingNumber + 1
+      prgStatus.Maximum = iLastNumber + iStartingNumber + 1
+
+      'Put files into working directory with new name
+      ShowProgress(iStartingNumber + 1, " Processing ...")
+      ' Files are first moved or copied into the working folder under their new names and only
+      ' then moved to the target, so a new name equal to a not-yet-processed original in the same
+      ' folder never collides.
+      For iRowNumber As Integer = 0 To iLastNumber
+        Dim sNewName As String = ""
+        If habitat.General.PadNumbers Then sNewName = txtNewFilename.Text + iStartingNumber.LeftPad(iLastNumberLength, "0"c) Else sNewName = txtNewFilename.Text & iStartingNumber
+        Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + lstBefore.Items(iRowNumber).ToString).ToLower
+        If habitat.General.LowerCaseExtension Then sExtension = sExtension.ToLower()
+        sNewName = sNewName + sExtension
+
+        Dim fromLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
+        ' A source file that vanished since listing is skipped, but its number is still consumed.
+        If BooleanMethods.VerifyFilePath(fromLocation) Then
+          Dim toLocationWorking As String = Path.Combine(APP_PATH, "Working", sNewName)
+          If habitat.General.CopyNotRename = False Then
+            Rename(fromLocation, toLocationWorking)
+          Else
+            FileCopy(fromLocation, toLocationWorking)
+          End If
+
+          lstAfter.Items.Add(sNewName)
+          ShowProgress(iStartingNumber + 1, " Processing " & NumberMethods.CInteger((iRowNumber * 100) / iLastNumber) & "%")
+        End If
+
+        iStartingNumber += 1
+      Next
+
+      lblStatus.Text = " Transfering Files ..."
+      iStartingNumber = prgStatus.Minimum
+      For iRowNumber As Integer = 0 To iLastNumber
+        Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstAfter.Items(iRowNumber).ToString)
+        Dim toLocationNormal As String = ""
+
+        If habitat.General.CopyNotRename = False Then
+          toLocationNormal = Path.Combine(lstSelectedPath.Tag.ToString, lstAfter.Items(iRowNumber).ToString)
+        Else
+          toLocationNormal = Path.Combine(txtCopyTo.Text, lstAfter.Items(iRowNumber).ToString)
+        End If
+
+        ' An existing file at the destination is never overwritten; that working file stays in the
+        ' working folder.
+        If BooleanMethods.VerifyFilePath(toLocationNormal) = False Then
+          Rename(fromLocation, toLocationNormal)
+        End If
+
+        ShowProgress(iStartingNumber + 1, " Transfering File (" & iRowNumber & " of " & iLastNumber & ")")
+        iStartingNumber += 1
+      Next
+
+      lblStatus.Text = " Done Processing"
+
+      LoadFilesFromSelectedDirectoryIntoList(lstSelectedPath.Tag.ToString)
+
+      ' Only a rename is undoable; a copy leaves the originals in place.
+      If habitat.General.CopyNotRename = False Then btnUndo.Enabled = True
+
+      RemoveTempDirectory()
+
+      MessageBox.Show(Me, "Done", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+      If habitat.General.OpenTargetFolderAfterRename Then
+        Dim sLocationToOpen As String = ""
+        If habitat.General.CopyNotRename Then sLocationToOpen = txtCopyTo.Text Else sLocationToOpen = lstSelectedPath.Tag.ToString
+
+        ' UseShellExecute must be True to open a folder path; .NET 8 defaults it to False.
+        Process.Start(New ProcessStartInfo(sLocationToOpen) With {.WindowStyle = ProcessWindowStyle.Normal, .UseShellExecute = True})
+      End If
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  ''' <summary>
+  ''' Reverses the last rename by pairing lstAfter and lstBefore by index, again through the working
+  ''' folder so names shared between the two lists cannot collide. Both lists must still hold the
+  ''' entries of the last rename.
+  ''' </summary>
+  Private Sub btnUndo_Click(sender As Object, e As EventArgs) Handles btnUndo.Click
+    Try
+      Dim iLastNumber As Integer = lstBefore.Items.Count - 1
+
+      prgStatus.Minimum = 1
+      prgStatus.Maximum = iLastNumber + 1
+      ShowProgress(0, " Performing Undo ...")
+
+      CreateTempDirectory()
+
+      For iRowNumber As Integer = 0 To iLastNumber
+        Dim fromLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstAfter.Items(iRowNumber).ToString)
+        If BooleanMethods.VerifyFilePath(fromLocation) Then
+          Dim toLocation As String = Path.Combine(APP_PATH, "Working", lstBefore.Items(iRowNumber).ToString)
+
+          Rename(fromLocation, toLocation)
+          ShowProgress(iRowNumber + 1, " Undoing " + NumberMethods.CInteger(((iRowNumber * 100) / iLastNumber)).ToString + "%")
+        End If
+      Next
+
+      lblStatus.Text = " Transfering Files ..."
+      For iRowNumber As Integer = 0 To iLastNumber
+        Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstBefore.Items(iRowNumber).ToString)
+        If BooleanMethods.VerifyFilePath(fromLocation) Then
+          Dim toLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
+
+          Rename(fromLocation, toLocation)
+          ShowProgress(iRowNumber + 1, " Transfering File (" + (iRowNumber + 1).ToString + " of " + (iLastNumber + 1).ToString + ")")
+        End If
+      Next
+
+      lblStatus.Text = " Done undoing the renaming process"
+
+      LoadFilesFromSelectedDirectoryIntoList(lstSelectedPath.Tag.ToString)
+
+      RemoveTempDirectory()
+
+      btnUndo.Enabled = False
+
+      MessageBox.Show(Me, "Done", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub btnAbout_Click(sender As Object, e As EventArgs) Handles btnAbout.Click
+    Dim dlg As New frmAbout
+    dlg.ShowDialog(Me)
+    dlg.Dispose()
+  End Sub
+
+  Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
+    Try
+      ' Answering No reports "Operation cancelled." through the error box.
+      If MessageBox.Show(Me, "Are you sure you want to reset the form to the original (blank) settings?", "Verify", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Throw New Exception("Operation cancelled.")
+
+      lstSelectedPath.Items.Clear()
+      ' Only the visible fields are reset; saved settings and the folder in Tag are unchanged.
+      txtNewFilename.Text = "Sample-"
+      txtCopyTo.Text = ""
+      Beep()
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub btnSettings_Click(sender As Object, e As EventArgs) Handles btnSettings.Click
+
+    Dim dlg As New frmSettings
+    dlg.ShowDialog(Me)
+    dlg.Dispose()
+
+    ' Settings may have changed padding, extension case or copy mode, so the sample and the copy
+    ' button are refreshed.
+    MakeSampleNewFilename()
+    SetCopyToStatus()
+  End Sub
+
+  Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+    Close()
+  End Sub
+
+  Private Sub txtNewFilename_KeyDown(sender As Object, e As KeyEventArgs) Handles txtNewFilename.KeyDown
+    Watcher_EnterTabsToNextControl(e)
+  End Sub
+
+  Private Sub txtNewFilename_Leave(sender As Object, e As EventArgs) Handles txtNewFilename.Leave
+    Try
+      Dim sTitle As String = txtNewFilename.Text.Trim
+
+      ' Characters Windows forbids in file names are stripped, not rejected; "a:b?" becomes "ab".
+      Dim illegalFilenameCharacters As String = "\/:*?""<>|"
+
+      For icount As Integer = 0 To illegalFilenameCharacters.Length - 1
+        sTitle = sTitle.Replace(illegalFilenameCharacters.Substring(icount, 1), "")
+      Next
+
+      txtNewFilename.Text = sTitle
+
+      habitat.General.NewFilename = txtNewFilename.Text
+
+      Dim result As ReturnStructure = SaveJsonSettings()
+      If result.Success = False Then Throw New Exception(result.Message)
+
+      MakeSampleNewFilename()
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub txtCopyTo_TextChanged(sender As Object, e As EventArgs) Handles txtCopyTo.TextChanged
+    ToolTip1.SetToolTip(txtCopyTo, "Copy To Folder: " + txtCopyTo.Text.Trim)
+  End Sub
+
+  Private Sub lstSelectedPath_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstSelectedPath.SelectedIndexChanged
+    Try
+      'Get the selected index from the listbox and proceed accordingly
+      Dim iIndex As Integer = lstSelectedPath.SelectedIndex
+      If iIndex = -1 Then Exit Sub
+
+      'set the tooltip
+      Dim sFilename As String = lstSelectedPath.Items(iIndex).ToString
+      ToolTip1.SetToolTip(lstSelectedPath, " Selected Filename:  " + sFilename + " ")
+
+      If habitat.General.UseHighlightedFile = False Then Exit Sub
+
+      'Get the extension
+      Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + sFilename).ToLower
+
+      'Clean the filename to eliminate the suffix
+      Dim sNewFilename As String = sFilename.Replace(sExtension, "")
+
+      'Save the naming
+      txtNewFilename.Text = sNewFilename
+
+    Catch ex As Exception
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub LoadFilesFromSelectedDirectoryIntoList(sDirectory As String)
+    Try
+      ' A missing folder leaves the list and the controls exactly as they were.
+      If BooleanMethods.VerifyDirectory(sDirectory) Then
+        Dim diTargetDirectoryName0 As New DirectoryInfo(sDirectory)
+        Dim aryFiles() As FileInfo = diTargetDirectoryName0.GetFiles
+
+        lstSelectedPath.Items.Clear()
+
+        ' Tag keeps the loaded folder path; rename, undo and the extension lookup all build their
+        ' paths from it.
+        lstSelectedPath.Tag = sDirectory
+        For Each fiFile As FileInfo In aryFiles
+          ' Files with the System attribute are left out and never renamed.
+          If (File.GetAttributes(fiFile.FullName) And FileAttributes.System) <> FileAttributes.System Then
+            lstSelectedPath.Items.Add(fiFile)
+          End If
+        Next
+
+        ToolTip1.SetToolTip(lstSelectedPath, " Selected Folder:  " + diTargetDirectoryName0.FullName + " ")
+
+        lblFileCount.Text = "File Count: " + lstSelectedPath.Items.Count.ToString
+
+        UnlockFormControls(True)
+      End If
+    Catch ex As Exception
+      UnlockFormControls(False)
+      MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Try
+  End Sub
+
+  Private Sub AdjustFormAfterLoadingFolder()
+    btnUndo.Enabled = False
+  End Sub
+
+  Private Sub UnlockFormControls(bEnableControls As Boolean)
+    lstSelectedPath.Enabled = bEnableControls
+
+    btnRename.Enabled = bEnableControls
+
+    btnUndo.Enabled = bEnableControls
+  End Sub
+
+  Private Sub SetCopyToStatus()
+    Dim bState As Boolean = habitat.General.CopyNotRename
+
+    btnCopyTo.Enabled = bState
+  End Sub
+
+  Public Sub MakeSampleNewFilename()
+    Dim sFilename As String = " New filename example: " + txtNewFilename.Text
+
+    'add the number portion
+    If habitat.General.PadNumbers Then
+      ' This is a fixed sample; the real padding width is set from the highest number at rename
+      ' time.
+      sFilename = sFilename + "001."
+    Else
+      sFilename = sFilename + "1."
+    End If
+
+    'add the extension
+    If habitat.General.LowerCaseExtension Then
+      sFilename = sFilename + "jpg"
+    Else
+      sFilename = sFilename + "JPG"
+    End If
+
+    'set the tooltip
+    ToolTip1.SetToolTip(txtNewFilename, sFilename)
+  End Sub
+
+  Public Sub ShowProgress(iProgress As Integer, sCaption As String)
+    Try
+      ' A value outside Minimum..Maximum throws; the empty catch swallows it, which also skips the
+      ' caption and DoEvents for that call.
+      prgStatus.Value = iProgress
+      lblStatus.Text = sCaption
+
+      ' Lets the form repaint and the bar update while the loops run on the UI thread.
+      DoEvents()
+    Catch ex As Exception
+    End Try
+  End Sub
+End Class
