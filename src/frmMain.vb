@@ -385,7 +385,7 @@ Public Class frmMain
         For Each fiFile As FileInfo In aryFiles
           ' Files with the System attribute are left out and never renamed.
           If (File.GetAttributes(fiFile.FullName) And FileAttributes.System) <> FileAttributes.System Then
-            lstSelectedPath.Items.Add(fiFile)
+            lstSelectedPath.Items.Add(fiFile.Name)
           End If
         Next
 
