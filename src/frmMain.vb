@@ -108,11 +108,11 @@ Public Class frmMain
         If resultSave.Success = False Then Throw New Exception(resultSave.Message)
       End If
 
-      ' This is the last index, not the count; a folder holding one file gives 0 and is refused on
-      ' the next line.
+      ' This is the last index, not the count; only an empty folder gives -1 and is refused on the
+      ' next line.
       Dim iLastNumber As Integer = lstSelectedPath.Items.Count - 1
 
-      If iLastNumber < 1 Then Throw New Exception("There are NO records in this directory to process.")
+      If iLastNumber < 0 Then Throw New Exception("There are NO records in this directory to process.")
       ' Numbers are capped at four digits: the highest number used, start plus last index, must
       ' not exceed 9999; with a start of 9000 at most 1000 files pass.
       If iLastNumber > (9999 - iStartingNumber) Then Throw New Exception("There are too many records to process." + vbCrLf + vbCrLf + "The maximum number of records allowed is " & 9999)
@@ -156,7 +156,7 @@ Public Class frmMain
       For iRowNumber As Integer = 0 To iLastNumber
         Dim sNewName As String = ""
         If habitat.General.PadNumbers Then sNewName = txtNewFilename.Text + iStartingNumber.LeftPad(iLastNumberLength, "0"c) Else sNewName = txtNewFilename.Text & iStartingNumber
-        Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + lstBefore.Items(iRowNumber).ToString).ToLower
+        Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + lstBefore.Items(iRowNumber).ToString)
         If habitat.General.LowerCaseExtension Then sExtension = sExtension.ToLower()
         sNewName = sNewName + sExtension
 
@@ -357,7 +357,7 @@ Public Class frmMain
       If habitat.General.UseHighlightedFile = False Then Exit Sub
 
       'Get the extension
-      Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + sFilename).ToLower
+      Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + sFilename)
 
       'Clean the filename to eliminate the suffix
       Dim sNewFilename As String = sFilename.Replace(sExtension, "")
