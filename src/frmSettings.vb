@@ -92,6 +92,7 @@ Public Class frmSettings
             chkPadNumbers.Checked = True
             chkCopyNotRename.Checked = False
             chkUseHighlighted.Checked = False
+            chkOpenTargetFolder.Checked = False
             optStartMode1.Checked = True
             Beep()
         Catch ex As Exception
