@@ -33,7 +33,7 @@ Friend Class frmStartValue
     Hide()
   End Sub
 
-  Private Sub txtStartNumber_KeyDown(sender As Object, e As KeyEventArgs)
+  Private Sub txtStartNumber_KeyDown(sender As Object, e As KeyEventArgs) Handles nudStartValue.KeyDown
     Watcher_EnterTabsToNextControl(e)
   End Sub
 
