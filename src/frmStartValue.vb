@@ -23,14 +23,14 @@ Friend Class frmStartValue
 
   Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
     bUserCancelledForm = True
-    Hide()
+    Close()
   End Sub
 
   Private Sub btnOkay_Click(sender As Object, e As EventArgs) Handles btnOkay.Click
     bUserCancelledForm = False
     iTypedInStartValue = NumberMethods.CInteger(nudStartValue.Value)
     If iTypedInStartValue < 0 Then bUserCancelledForm = True
-    Hide()
+    Close()
   End Sub
 
   Private Sub txtStartNumber_KeyDown(sender As Object, e As KeyEventArgs) Handles nudStartValue.KeyDown

@@ -48,6 +48,7 @@ Public Class RenameTests
 		habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue
 		Dim sFolder = Folder("pics", "a.txt", "b.txt", "c.txt")
 		Click(Start(sFolder).btnRename, StartAt(iStart), Reply("OK"))
+		Assert.True(Main.Enabled)
 		Assert.Equal(Numbered("Sample-", iStart, 3, "0", ".txt"), Names(sFolder))
 		Assert.Equal(iStart, Saved().StartingNumber)
 		Assert.Equal(expected, habitat.General.NumberingMethod)
@@ -69,6 +70,7 @@ Public Class RenameTests
 		Dim sFolder = Folder("pics", "a.txt")
 		Click(Start(sFolder).btnRename, Sub(f) Press(f, "Cancel"), Reply("OK"))
 		Assert.Equal({Msg.PressedCancelMustEnterStartValue}, Messages)
+		Assert.True(Main.Enabled)
 		Assert.Equal({"a.txt"}, Names(sFolder))
 	End Sub
 
