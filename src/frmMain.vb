@@ -161,7 +161,9 @@ Public Class frmMain
         sNewName = sNewName + sExtension
 
         Dim fromLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
-        ' A source file that vanished since listing is skipped, but its number is still consumed.
+        ' A source file that vanished since listing is skipped, but its number is still consumed and
+        ' its new name still listed, so lstAfter stays paired with lstBefore by index.
+        lstAfter.Items.Add(sNewName)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
           Dim toLocationWorking As String = Path.Combine(APP_PATH, "Working", sNewName)
           If habitat.General.CopyNotRename = False Then
@@ -170,7 +172,6 @@ Public Class frmMain
             FileCopy(fromLocation, toLocationWorking)
           End If
 
-          lstAfter.Items.Add(sNewName)
           ShowProgress(iStartingNumber + 1, " Processing " & NumberMethods.CInteger((iRowNumber * 100) / iLastNumber) & "%")
         End If
 
@@ -189,10 +190,16 @@ Public Class frmMain
           toLocationNormal = Path.Combine(txtCopyTo.Text, lstAfter.Items(iRowNumber).ToString)
         End If
 
-        ' An existing file at the destination is never overwritten; that working file stays in the
-        ' working folder.
-        If BooleanMethods.VerifyFilePath(toLocationNormal) = False Then
-          Rename(fromLocation, toLocationNormal)
+        ' A skipped source has no working file. An existing file at the destination is never
+        ' overwritten: a copy then stays in the working folder, and a renamed file goes back under
+        ' its old name, which lstAfter then holds so Undo leaves it alone.
+        If BooleanMethods.VerifyFilePath(fromLocation) Then
+          If BooleanMethods.VerifyFilePath(toLocationNormal) = False Then
+            Rename(fromLocation, toLocationNormal)
+          ElseIf habitat.General.CopyNotRename = False Then
+            Rename(fromLocation, Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString))
+            lstAfter.Items(iRowNumber) = lstBefore.Items(iRowNumber)
+          End If
         End If
 
         ShowProgress(iStartingNumber + 1, " Transfering File (" & iRowNumber & " of " & iLastNumber & ")")
@@ -253,6 +260,8 @@ Public Class frmMain
         Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstBefore.Items(iRowNumber).ToString)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
           Dim toLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
+          ' An existing file is never overwritten; the file then keeps its new name.
+          If BooleanMethods.VerifyFilePath(toLocation) Then toLocation = Path.Combine(lstSelectedPath.Tag.ToString, lstAfter.Items(iRowNumber).ToString)
 
           Rename(fromLocation, toLocation)
           ShowProgress(iRowNumber + 1, " Transfering File (" + (iRowNumber + 1).ToString + " of " + (iLastNumber + 1).ToString + ")")

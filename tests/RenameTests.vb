@@ -19,6 +19,36 @@ Public Class RenameTests
 	End Sub
 
 	<Fact>
+	Public Sub AFileGoneBeforeRenameIsSkippedAndUndoStillPairs()
+		Dim sFolder = Folder("pics", "a.txt", "b.txt", "c.txt")
+		Dim frm = Start(sFolder)
+		Dim sGone = frm.lstSelectedPath.Items(1).ToString()
+		File.Delete(Path.Combine(sFolder, sGone))
+		Click(frm.btnRename, Reply("OK"))
+		Assert.Equal({"Sample-1.txt", "Sample-3.txt"}, Names(sFolder))
+		Click(frm.btnUndo, Reply("OK"))
+		Assert.Equal({"Done", "Done"}, Messages)
+		Assert.Equal({"a.txt", "b.txt", "c.txt"}.Except({sGone}), Names(sFolder))
+	End Sub
+
+	<Fact>
+	Public Sub FilesThatTurnUpMeanwhileAreNeitherOverwrittenNorLost()
+		Dim sFolder = Folder("pics", "a.txt", "b.txt")
+		Dim frm = Start(sFolder)
+		Dim listed = frm.lstSelectedPath.Items.Cast(Of String).ToArray()
+		File.WriteAllText(Path.Combine(sFolder, "Sample-2.txt"), "new")
+		Click(frm.btnRename, Reply("OK"))
+		Assert.Equal({"Sample-1.txt", "Sample-2.txt", listed(1)}, Names(sFolder))
+		Assert.Equal(listed(1), frm.lstAfter.Items(1))
+		File.WriteAllText(Path.Combine(sFolder, listed(0)), "new")
+		Click(frm.btnUndo, Reply("OK"))
+		Assert.Equal({"Done", "Done"}, Messages)
+		Dim kept = {"Sample-1.txt", "Sample-2.txt", listed(0), listed(1)}
+		Assert.Equal(kept.OrderBy(Function(f) f, StringComparer.Ordinal), Names(sFolder))
+		Assert.Equal({listed(0), "new", "new", listed(1)}, kept.Select(Function(f) File.ReadAllText(Path.Combine(sFolder, f))))
+	End Sub
+
+	<Fact>
 	Public Sub RenameTakesAFolderOfOneFile()
 		Dim sFolder = Folder("pics", "a.txt")
 		Click(Start(sFolder).btnRename, Reply("OK"))
