@@ -211,7 +211,7 @@ Public Class frmMain
       LoadFilesFromSelectedDirectoryIntoList(lstSelectedPath.Tag.ToString)
 
       ' Only a rename is undoable; a copy leaves the originals in place.
-      If habitat.General.CopyNotRename = False Then btnUndo.Enabled = True
+      btnUndo.Enabled = (habitat.General.CopyNotRename = False)
 
       RemoveTempDirectory()
 
