@@ -369,7 +369,7 @@ Public Class frmMain
       Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + sFilename)
 
       'Clean the filename to eliminate the suffix
-      Dim sNewFilename As String = sFilename.Replace(sExtension, "")
+      Dim sNewFilename As String = sFilename.Substring(0, sFilename.Length - sExtension.Length)
 
       'Save the naming
       txtNewFilename.Text = sNewFilename
