@@ -91,7 +91,10 @@ Public Class frmMain
         dlg.ShowDialog(Me)
 
         ' Cancelling aborts the whole run before any file is touched.
-        If dlg.WasCancelled Then Throw New Exception("You pressed Cancel when asked for a number to start naming files during processing." + vbCrLf + vbCrLf + "You must enter a value.")
+        If dlg.WasCancelled Then
+          dlg.Dispose()
+          Throw New Exception("You pressed Cancel when asked for a number to start naming files during processing." + vbCrLf + vbCrLf + "You must enter a value.")
+        End If
         ' A start value of 0 is stored as the StartAtZero method, so later runs skip this dialog.
         If dlg.StartValue = 0 Then
           habitat.General.NumberingMethod = NumberingStartMethod.StartAtZero
