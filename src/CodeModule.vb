@@ -8,7 +8,7 @@ Public Module CodeModule
 
 #Region "Main Section"
 	''' <summary>
-	''' Settings must load before frmMain is built, because habitat stays Nothing until LoadSettings
+	''' Settings must load before frmMain is built, because AppSettings stays Nothing until LoadSettings
 	''' runs. A load failure is thrown here and ends the program.
 	''' </summary>
 	Public Sub Main()
@@ -33,7 +33,7 @@ Public Module CodeModule
 #Region "Settings Section"
 	''' <summary>
 	''' Errors are caught and returned in ReturnStructure instead of being thrown. If reading fails,
-	''' habitat keeps its previous value.
+	''' AppSettings keeps its previous value.
 	''' </summary>
 	Public Function LoadSettings() As ReturnStructure
 		Dim fReturn = New ReturnStructure
@@ -41,7 +41,7 @@ Public Module CodeModule
 			Dim strJsonSettingsFile As String = System.IO.Path.Combine(APP_PATH, FILE_JSON)
 			Dim objSM = New SettingManager(strJsonSettingsFile, True)
 			objSM.Load()
-			habitat = objSM.GetSection(Of SectionOne)(SETTING_SECTION_ONE, False, Nothing)
+			AppSettings = objSM.GetSection(Of SectionOne)(SETTING_SECTION_ONE, False, Nothing)
 			fReturn.Success = True
 		Catch ex As Exception
 			fReturn.Success = False
@@ -58,7 +58,7 @@ Public Module CodeModule
 			' Load runs before SetSection, so the manager starts from the file's current contents
 			' before Section1 is written and saved.
 			objSM.Load()
-			objSM.SetSection(habitat, SETTING_SECTION_ONE, Nothing)
+			objSM.SetSection(AppSettings, SETTING_SECTION_ONE, Nothing)
 
 			objSM.Save(True)
 			fReturn.Success = True

@@ -21,7 +21,7 @@ Public Module Variables
 	''' <summary>
 	''' This is Nothing until LoadSettings runs.
 	''' </summary>
-	Public habitat As SectionOne
+	Public AppSettings As SectionOne
 	Public APP_PATH As String = Application.StartupPath
 
 End Module

@@ -10,15 +10,15 @@ Public Class frmMain
 
       RemoveTempDirectory()
 
-      LoadFilesFromSelectedDirectoryIntoList(habitat.General.PreviousFileDirectory)
+      LoadFilesFromSelectedDirectoryIntoList(AppSettings.General.PreviousFileDirectory)
 
       ' Must follow the load, because UnlockFormControls enables Undo and a freshly loaded folder
       ' has nothing to undo.
       AdjustFormAfterLoadingFolder()
 
-      txtNewFilename.Text = habitat.General.NewFilename
+      txtNewFilename.Text = AppSettings.General.NewFilename
 
-      txtCopyTo.Text = habitat.General.CopyToDirectory
+      txtCopyTo.Text = AppSettings.General.CopyToDirectory
 
       SetCopyToStatus()
 
@@ -32,13 +32,13 @@ Public Class frmMain
       With FolderBrowserDialog1
         .Description = "Select Folder To Process"
         .RootFolder = Environment.SpecialFolder.MyComputer
-        .SelectedPath = habitat.General.PreviousFileDirectory
+        .SelectedPath = AppSettings.General.PreviousFileDirectory
         .ShowNewFolderButton = False
 
         If .ShowDialog = DialogResult.OK Then
           ' Upper-casing catches "c:\" as well.
           If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
-          habitat.General.PreviousFileDirectory = .SelectedPath
+          AppSettings.General.PreviousFileDirectory = .SelectedPath
 
           ' Saved before loading, so the chosen folder is remembered even if loading it fails.
           Dim resultSave As ReturnStructure = SaveJsonSettings()
@@ -61,12 +61,12 @@ Public Class frmMain
       With FolderBrowserDialog1
         .Description = "Select Folder To Copy Files Into"
         .RootFolder = Environment.SpecialFolder.MyComputer
-        .SelectedPath = habitat.General.CopyToDirectory
+        .SelectedPath = AppSettings.General.CopyToDirectory
         .ShowNewFolderButton = False
 
         If .ShowDialog = DialogResult.OK Then
           If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
-          habitat.General.CopyToDirectory = .SelectedPath
+          AppSettings.General.CopyToDirectory = .SelectedPath
 
           Dim resultSave As ReturnStructure = SaveJsonSettings()
           If resultSave.Success = False Then Throw New Exception(resultSave.Message)
@@ -83,10 +83,10 @@ Public Class frmMain
 
   Private Sub btnRename_Click(sender As Object, e As EventArgs) Handles btnRename.Click
     Try
-      Dim iStartingNumber As Integer = habitat.General.NumberingMethod.GetNumber()
+      Dim iStartingNumber As Integer = AppSettings.General.NumberingMethod.GetNumber()
       Dim iLastNumberLength As Integer
 
-      If habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue Then
+      If AppSettings.General.NumberingMethod = NumberingStartMethod.AskForStartValue Then
         Dim dlg As New frmStartValue
         dlg.ShowDialog(Me)
 
@@ -97,7 +97,7 @@ Public Class frmMain
         End If
         ' A start value of 0 is stored as the StartAtZero method, so later runs skip this dialog.
         If dlg.StartValue = 0 Then
-          habitat.General.NumberingMethod = NumberingStartMethod.StartAtZero
+          AppSettings.General.NumberingMethod = NumberingStartMethod.StartAtZero
           iStartingNumber = 0
         Else
           iStartingNumber = dlg.StartValue
@@ -105,7 +105,7 @@ Public Class frmMain
 
         dlg.Dispose()
 
-        habitat.General.StartingNumber = iStartingNumber
+        AppSettings.General.StartingNumber = iStartingNumber
 
         Dim resultSave As ReturnStructure = SaveJsonSettings()
         If resultSave.Success = False Then Throw New Exception(resultSave.Message)
@@ -129,7 +129,7 @@ Public Class frmMain
 
       If lstSelectedPath.Tag.ToString.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
 
-      If habitat.General.CopyNotRename Then
+      If AppSettings.General.CopyNotRename Then
         If BooleanMethods.VerifyDirectory(txtCopyTo.Text) = False Then Throw New Exception("You must select a valid folder to copy the files into.")
         ' The copy target must differ from the source folder, compared ignoring case and a
         ' trailing backslash.
@@ -158,9 +158,9 @@ Public Class frmMain
       ' folder never collides.
       For iRowNumber As Integer = 0 To iLastNumber
         Dim sNewName As String = ""
-        If habitat.General.PadNumbers Then sNewName = txtNewFilename.Text + iStartingNumber.LeftPad(iLastNumberLength, "0"c) Else sNewName = txtNewFilename.Text & iStartingNumber
+        If AppSettings.General.PadNumbers Then sNewName = txtNewFilename.Text + iStartingNumber.LeftPad(iLastNumberLength, "0"c) Else sNewName = txtNewFilename.Text & iStartingNumber
         Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + lstBefore.Items(iRowNumber).ToString)
-        If habitat.General.LowerCaseExtension Then sExtension = sExtension.ToLower()
+        If AppSettings.General.LowerCaseExtension Then sExtension = sExtension.ToLower()
         sNewName = sNewName + sExtension
 
         Dim fromLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
@@ -169,7 +169,7 @@ Public Class frmMain
         lstAfter.Items.Add(sNewName)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
           Dim toLocationWorking As String = Path.Combine(APP_PATH, "Working", sNewName)
-          If habitat.General.CopyNotRename = False Then
+          If AppSettings.General.CopyNotRename = False Then
             Rename(fromLocation, toLocationWorking)
           Else
             FileCopy(fromLocation, toLocationWorking)
@@ -187,7 +187,7 @@ Public Class frmMain
         Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstAfter.Items(iRowNumber).ToString)
         Dim toLocationNormal As String = ""
 
-        If habitat.General.CopyNotRename = False Then
+        If AppSettings.General.CopyNotRename = False Then
           toLocationNormal = Path.Combine(lstSelectedPath.Tag.ToString, lstAfter.Items(iRowNumber).ToString)
         Else
           toLocationNormal = Path.Combine(txtCopyTo.Text, lstAfter.Items(iRowNumber).ToString)
@@ -199,7 +199,7 @@ Public Class frmMain
         If BooleanMethods.VerifyFilePath(fromLocation) Then
           If BooleanMethods.VerifyFilePath(toLocationNormal) = False Then
             Rename(fromLocation, toLocationNormal)
-          ElseIf habitat.General.CopyNotRename = False Then
+          ElseIf AppSettings.General.CopyNotRename = False Then
             Rename(fromLocation, Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString))
             lstAfter.Items(iRowNumber) = lstBefore.Items(iRowNumber)
           End If
@@ -214,15 +214,15 @@ Public Class frmMain
       LoadFilesFromSelectedDirectoryIntoList(lstSelectedPath.Tag.ToString)
 
       ' Only a rename is undoable; a copy leaves the originals in place.
-      btnUndo.Enabled = (habitat.General.CopyNotRename = False)
+      btnUndo.Enabled = (AppSettings.General.CopyNotRename = False)
 
       RemoveTempDirectory()
 
       MessageBox.Show(Me, "Done", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-      If habitat.General.OpenTargetFolderAfterRename Then
+      If AppSettings.General.OpenTargetFolderAfterRename Then
         Dim sLocationToOpen As String = ""
-        If habitat.General.CopyNotRename Then sLocationToOpen = txtCopyTo.Text Else sLocationToOpen = lstSelectedPath.Tag.ToString
+        If AppSettings.General.CopyNotRename Then sLocationToOpen = txtCopyTo.Text Else sLocationToOpen = lstSelectedPath.Tag.ToString
 
         ' UseShellExecute must be True to open a folder path; .NET 8 defaults it to False.
         Process.Start(New ProcessStartInfo(sLocationToOpen) With {.WindowStyle = ProcessWindowStyle.Normal, .UseShellExecute = True})
@@ -341,7 +341,7 @@ Public Class frmMain
 
       txtNewFilename.Text = sTitle
 
-      habitat.General.NewFilename = txtNewFilename.Text
+      AppSettings.General.NewFilename = txtNewFilename.Text
 
       Dim result As ReturnStructure = SaveJsonSettings()
       If result.Success = False Then Throw New Exception(result.Message)
@@ -366,7 +366,7 @@ Public Class frmMain
       Dim sFilename As String = lstSelectedPath.Items(iIndex).ToString
       ToolTip1.SetToolTip(lstSelectedPath, " Selected Filename:  " + sFilename + " ")
 
-      If habitat.General.UseHighlightedFile = False Then Exit Sub
+      If AppSettings.General.UseHighlightedFile = False Then Exit Sub
 
       'Get the extension
       Dim sExtension As String = Path.GetExtension(lstSelectedPath.Tag.ToString + "\" + sFilename)
@@ -426,7 +426,7 @@ Public Class frmMain
   End Sub
 
   Private Sub SetCopyToStatus()
-    Dim bState As Boolean = habitat.General.CopyNotRename
+    Dim bState As Boolean = AppSettings.General.CopyNotRename
 
     btnCopyTo.Enabled = bState
   End Sub
@@ -435,7 +435,7 @@ Public Class frmMain
     Dim sFilename As String = " New filename example: " + txtNewFilename.Text
 
     'add the number portion
-    If habitat.General.PadNumbers Then
+    If AppSettings.General.PadNumbers Then
       ' This is a fixed sample; the real padding width is set from the highest number at rename
       ' time.
       sFilename = sFilename + "001."
@@ -444,7 +444,7 @@ Public Class frmMain
     End If
 
     'add the extension
-    If habitat.General.LowerCaseExtension Then
+    If AppSettings.General.LowerCaseExtension Then
       sFilename = sFilename + "jpg"
     Else
       sFilename = sFilename + "JPG"

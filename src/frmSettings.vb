@@ -9,7 +9,7 @@ Public Class frmSettings
             m_bFormLoading = True
 
             ' Declare the variables
-            Dim ctl As GeneralSettings = habitat.General
+            Dim ctl As GeneralSettings = AppSettings.General
 
             chkLowercaseExtensions.Checked = ctl.LowerCaseExtension
             chkPadNumbers.Checked = ctl.PadNumbers
@@ -42,9 +42,9 @@ Public Class frmSettings
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
             ' Declare the variables
-            Dim ctl As GeneralSettings = habitat.General
+            Dim ctl As GeneralSettings = AppSettings.General
 
-            ' These assignments change the shared habitat.General values before saving, so they
+            ' These assignments change the shared AppSettings.General values before saving, so they
             ' stay changed in memory even if the save fails.
             ctl.LowerCaseExtension = chkLowercaseExtensions.Checked
             ctl.PadNumbers = chkPadNumbers.Checked

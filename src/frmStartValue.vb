@@ -14,7 +14,7 @@ Friend Class frmStartValue
     Try
       ' Assigning a saved number outside the control's 0 to 9990 range throws. The message is
       ' shown and the control keeps its default.
-      nudStartValue.Value = habitat.General.StartingNumber
+      nudStartValue.Value = AppSettings.General.StartingNumber
 
     Catch ex As Exception
       MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -39,12 +39,12 @@ Public MustInherit Class Harness
 	''' <summary>The settings as AppSettings.json holds them now.</summary>
 	Protected Function Saved() As GeneralSettings
 		Assert.True(LoadSettings().Success)
-		Return habitat.General
+		Return AppSettings.General
 	End Function
 
 	''' <summary>Shows frmMain as Main does, with the given folder remembered.</summary>
 	Protected Function Start(Optional sFolder As String = Nothing) As frmMain
-		If sFolder IsNot Nothing Then habitat.General.PreviousFileDirectory = sFolder
+		If sFolder IsNot Nothing Then AppSettings.General.PreviousFileDirectory = sFolder
 		Main = New frmMain()
 		Main.Show()
 		Return Main

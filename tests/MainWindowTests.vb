@@ -24,7 +24,7 @@ Public Class MainWindowTests
 
 	<Fact>
 	Public Sub UseSelectedFilenameTakesTheNameWithoutExtension()
-		habitat.General.UseHighlightedFile = True
+		AppSettings.General.UseHighlightedFile = True
 		Dim frm = Start(Folder("pics", "Photo.JPG"))
 		frm.lstSelectedPath.SelectedIndex = 0
 		Assert.Equal("Photo", frm.txtNewFilename.Text)
@@ -32,7 +32,7 @@ Public Class MainWindowTests
 
 	<Fact>
 	Public Sub ResetAsksFirst()
-		habitat.General.CopyToDirectory = Folder("target")
+		AppSettings.General.CopyToDirectory = Folder("target")
 		Dim frm = Start(Folder("pics", "a.jpg"))
 		frm.txtNewFilename.Text = "Trip-"
 		Click(frm.btnReset, Reply("No"), Reply("OK"))
@@ -70,12 +70,12 @@ Public Class MainWindowTests
 
 	<Fact>
 	Public Sub SettingsResetRestoresEveryDefault()
-		habitat.General.LowerCaseExtension = False
-		habitat.General.PadNumbers = False
-		habitat.General.CopyNotRename = True
-		habitat.General.UseHighlightedFile = True
-		habitat.General.OpenTargetFolderAfterRename = True
-		habitat.General.NumberingMethod = NumberingStartMethod.StartAtZero
+		AppSettings.General.LowerCaseExtension = False
+		AppSettings.General.PadNumbers = False
+		AppSettings.General.CopyNotRename = True
+		AppSettings.General.UseHighlightedFile = True
+		AppSettings.General.OpenTargetFolderAfterRename = True
+		AppSettings.General.NumberingMethod = NumberingStartMethod.StartAtZero
 		Dim frm = Start()
 		Dim shown As Boolean() = Nothing
 		Click(frm.btnSettings, Sub(f)

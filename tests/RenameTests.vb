@@ -7,9 +7,9 @@ Public Class RenameTests
 	<InlineData(NumberingStartMethod.StartAtOne, True, 1, "00")>
 	<InlineData(NumberingStartMethod.StartAtZero, False, 0, "0")>
 	Public Sub RenameNumbersEveryFile(method As NumberingStartMethod, bPad As Boolean, iFirst As Integer, sFormat As String)
-		habitat.General.NumberingMethod = method
-		habitat.General.PadNumbers = bPad
-		habitat.General.NewFilename = "Trip-"
+		AppSettings.General.NumberingMethod = method
+		AppSettings.General.PadNumbers = bPad
+		AppSettings.General.NewFilename = "Trip-"
 		Dim sFolder = Folder("pics", Ten)
 		Dim frm = Start(sFolder)
 		Click(frm.btnRename, Reply("OK"))
@@ -59,7 +59,7 @@ Public Class RenameTests
 	<InlineData(False, ".JPG")>
 	<InlineData(True, ".jpg")>
 	Public Sub LowercaseExtensionsDecidesTheCase(bLower As Boolean, sExtension As String)
-		habitat.General.LowerCaseExtension = bLower
+		AppSettings.General.LowerCaseExtension = bLower
 		Dim sFolder = Folder("pics", "a.JPG", "b.JPG")
 		Click(Start(sFolder).btnRename, Reply("OK"))
 		Assert.Equal(Numbered("Sample-", 1, 2, "0", sExtension), Names(sFolder))
@@ -75,18 +75,18 @@ Public Class RenameTests
 	<InlineData(5, NumberingStartMethod.AskForStartValue)>
 	<InlineData(0, NumberingStartMethod.StartAtZero)>
 	Public Sub AskedStartValueIsUsedAndRemembered(iStart As Integer, expected As NumberingStartMethod)
-		habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue
+		AppSettings.General.NumberingMethod = NumberingStartMethod.AskForStartValue
 		Dim sFolder = Folder("pics", "a.txt", "b.txt", "c.txt")
 		Click(Start(sFolder).btnRename, StartAt(iStart), Reply("OK"))
 		Assert.True(Main.Enabled)
 		Assert.Equal(Numbered("Sample-", iStart, 3, "0", ".txt"), Names(sFolder))
 		Assert.Equal(iStart, Saved().StartingNumber)
-		Assert.Equal(expected, habitat.General.NumberingMethod)
+		Assert.Equal(expected, AppSettings.General.NumberingMethod)
 	End Sub
 
 	<Fact>
 	Public Sub StartValueLeavingTooFewNumbersIsRefused()
-		habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue
+		AppSettings.General.NumberingMethod = NumberingStartMethod.AskForStartValue
 		Dim files = Enumerable.Range(0, 12).Select(Function(i) i & ".txt").ToArray()
 		Dim sFolder = Folder("pics", files)
 		Click(Start(sFolder).btnRename, StartAt(9990), Reply("OK"))
@@ -96,7 +96,7 @@ Public Class RenameTests
 
 	<Fact>
 	Public Sub CancelledStartValueTouchesNothing()
-		habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue
+		AppSettings.General.NumberingMethod = NumberingStartMethod.AskForStartValue
 		Dim sFolder = Folder("pics", "a.txt")
 		Click(Start(sFolder).btnRename, Sub(f) Press(f, "Cancel"), Reply("OK"))
 		Assert.Equal({Msg.PressedCancelMustEnterStartValue}, Messages)
@@ -106,7 +106,7 @@ Public Class RenameTests
 
 	<Fact>
 	Public Sub CopyFillsTheChosenFolderAndKeepsTheOriginals()
-		habitat.General.CopyNotRename = True
+		AppSettings.General.CopyNotRename = True
 		Dim sTarget = Folder("target", "Sample-1.txt")
 		Dim sFolder = Folder("pics", "a.txt", "b.txt")
 		Dim frm = Start(sFolder)
@@ -123,9 +123,9 @@ Public Class RenameTests
 	<InlineData(False)>
 	<InlineData(True)>
 	Public Sub CopyRefusesAMissingTargetOrTheSourceItself(bSource As Boolean)
-		habitat.General.CopyNotRename = True
+		AppSettings.General.CopyNotRename = True
 		Dim sFolder = Folder("pics", "a.txt")
-		If bSource Then habitat.General.CopyToDirectory = sFolder
+		If bSource Then AppSettings.General.CopyToDirectory = sFolder
 		Click(Start(sFolder).btnRename, Reply("OK"))
 		Assert.Equal({Msg.Error.MustSelectValidFolderToCopyInto}, Messages)
 		Assert.Equal({"a.txt"}, Names(sFolder))

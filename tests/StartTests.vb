@@ -3,11 +3,11 @@ Public Class StartTests
 
 	<Fact>
 	Public Sub FirstRunLoadsDefaults()
-		Assert.Equal("Sample-", habitat.General.NewFilename)
-		Assert.Equal(NumberingStartMethod.StartAtOne, habitat.General.NumberingMethod)
-		Assert.True(habitat.General.PadNumbers)
-		Assert.True(habitat.General.LowerCaseExtension)
-		Assert.False(habitat.General.CopyNotRename)
+		Assert.Equal("Sample-", AppSettings.General.NewFilename)
+		Assert.Equal(NumberingStartMethod.StartAtOne, AppSettings.General.NumberingMethod)
+		Assert.True(AppSettings.General.PadNumbers)
+		Assert.True(AppSettings.General.LowerCaseExtension)
+		Assert.False(AppSettings.General.CopyNotRename)
 	End Sub
 
 	<Fact>
@@ -30,12 +30,12 @@ Public Class StartTests
 
 	<Fact>
 	Public Sub SavedSettingsComeBack()
-		habitat.General.NewFilename = "Trip-"
-		habitat.General.NumberingMethod = NumberingStartMethod.AskForStartValue
+		AppSettings.General.NewFilename = "Trip-"
+		AppSettings.General.NumberingMethod = NumberingStartMethod.AskForStartValue
 		Assert.True(SaveJsonSettings().Success)
-		habitat = Nothing
+		AppSettings = Nothing
 		Assert.Equal("Trip-", Saved().NewFilename)
-		Assert.Equal(NumberingStartMethod.AskForStartValue, habitat.General.NumberingMethod)
+		Assert.Equal(NumberingStartMethod.AskForStartValue, AppSettings.General.NumberingMethod)
 	End Sub
 
 	<Fact>
