@@ -16,7 +16,7 @@ End Class
 ''' from the JSON file never reaches the form empty.
 ''' </summary>
 Public Class GeneralSettings
-	Private c_sNewFilename As String = "Sample-"
+	Private c_sNewFilename As String = DEFAULT_FILENAME
 
 	Public Property NewFilename As String
 		Get
@@ -27,7 +27,7 @@ Public Class GeneralSettings
 			' base.
 			value = Trim(If(value, ""))
 			If value.Length = 0 Then
-				value = "Sample-"
+				value = DEFAULT_FILENAME
 			End If
 			c_sNewFilename = value
 		End Set
@@ -45,11 +45,11 @@ Public Class GeneralSettings
 		Set(value As String)
 			value = Trim(If(value, ""))
 			If value.Length = 0 Then
-				value = "C:\"
+				value = DEFAULT_DIRECTORY
 			End If
 			' A path that VerifyDirectory rejects also falls back to C:\, the same as a blank one.
 			If VerifyDirectory(value) = False Then
-				value = "C:\"
+				value = DEFAULT_DIRECTORY
 			End If
 			c_sPreviousFileDirectory = value
 		End Set
@@ -64,10 +64,10 @@ Public Class GeneralSettings
 		Set(value As String)
 			value = Trim(If(value, ""))
 			If value.Length = 0 Then
-				value = "C:\"
+				value = DEFAULT_DIRECTORY
 			End If
 			If VerifyDirectory(value) = False Then
-				value = "C:\"
+				value = DEFAULT_DIRECTORY
 			End If
 			c_sCopyToDirectory = value
 		End Set

@@ -37,7 +37,7 @@ Public Class frmMain
 
         If .ShowDialog = DialogResult.OK Then
           ' Upper-casing catches "c:\" as well.
-          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception(Msg.Error.CannotUseRootOfC)
           AppSettings.General.PreviousFileDirectory = .SelectedPath
 
           ' Saved before loading, so the chosen folder is remembered even if loading it fails.
@@ -65,7 +65,7 @@ Public Class frmMain
         .ShowNewFolderButton = False
 
         If .ShowDialog = DialogResult.OK Then
-          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+          If .SelectedPath.ToUpper = "C:\" Then Throw New Exception(Msg.Error.CannotUseRootOfC)
           AppSettings.General.CopyToDirectory = .SelectedPath
 
           Dim resultSave As ReturnStructure = SaveJsonSettings()
@@ -93,7 +93,7 @@ Public Class frmMain
         ' Cancelling aborts the whole run before any file is touched.
         If dlg.WasCancelled Then
           dlg.Dispose()
-          Throw New Exception("You pressed Cancel when asked for a number to start naming files during processing." + vbCrLf + vbCrLf + "You must enter a value.")
+          Throw New Exception(Msg.PressedCancelMustEnterStartValue)
         End If
         ' A start value of 0 is stored as the StartAtZero method, so later runs skip this dialog.
         If dlg.StartValue = 0 Then
@@ -115,26 +115,26 @@ Public Class frmMain
       ' next line.
       Dim iLastNumber As Integer = lstSelectedPath.Items.Count - 1
 
-      If iLastNumber < 0 Then Throw New Exception("There are NO records in this directory to process.")
+      If iLastNumber < 0 Then Throw New Exception(Msg.Error.NoRecordsInDirectory)
       ' Numbers are capped at four digits: the highest number used, start plus last index, must
       ' not exceed 9999; with a start of 9000 at most 1000 files pass.
-      If iLastNumber > (9999 - iStartingNumber) Then Throw New Exception("There are too many records to process." + vbCrLf + vbCrLf + "The maximum number of records allowed is " & 9999)
+      If iLastNumber > (MAX_FILE_COUNT - iStartingNumber) Then Throw New Exception(Msg.Error.TooManyRecordsToProcess & MAX_FILE_COUNT)
 
-      If iStartingNumber < 0 Then Throw New Exception("Your specified starting value is below zero.")
+      If iStartingNumber < 0 Then Throw New Exception(Msg.Error.SpecifiedStartingValueBelowZero)
 
       ' The padding width is the digit count of the highest number used; starting at 1 with 120
       ' files gives 120, so the first name ends in 001.
       iLastNumberLength = (iStartingNumber + iLastNumber).ToString.Length
-      If iLastNumberLength > 4 Then Throw New Exception("You have entered a starting number value that will exceed the maximum digits allowed.")
+      If iLastNumberLength > MAX_FILE_COUNT_LENGTH Then Throw New Exception(Msg.Error.StartingNumberExceedsMaximum)
 
-      If lstSelectedPath.Tag.ToString.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+      If lstSelectedPath.Tag.ToString.ToUpper = "C:\" Then Throw New Exception(Msg.Error.CannotUseRootOfC)
 
       If AppSettings.General.CopyNotRename Then
-        If BooleanMethods.VerifyDirectory(txtCopyTo.Text) = False Then Throw New Exception("You must select a valid folder to copy the files into.")
+        If BooleanMethods.VerifyDirectory(txtCopyTo.Text) = False Then Throw New Exception(Msg.Error.MustSelectValidFolderToCopyInto)
         ' The copy target must differ from the source folder, compared ignoring case and a
         ' trailing backslash.
-        If lstSelectedPath.Tag.ToString.ToUpper.RemoveTrailingBackslash = txtCopyTo.Text.ToUpper.RemoveTrailingBackslash Then Throw New Exception("You must select a valid folder to copy the files into.")
-        If txtCopyTo.Text.ToUpper = "C:\" Then Throw New Exception("You cannot work with the root of C:")
+        If lstSelectedPath.Tag.ToString.ToUpper.RemoveTrailingBackslash = txtCopyTo.Text.ToUpper.RemoveTrailingBackslash Then Throw New Exception(Msg.Error.MustSelectValidFolderToCopyInto)
+        If txtCopyTo.Text.ToUpper = "C:\" Then Throw New Exception(Msg.Error.CannotUseRootOfC)
       End If
 
       lstBefore.Items.Clear()
@@ -168,7 +168,7 @@ Public Class frmMain
         ' its new name still listed, so lstAfter stays paired with lstBefore by index.
         lstAfter.Items.Add(sNewName)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
-          Dim toLocationWorking As String = Path.Combine(APP_PATH, "Working", sNewName)
+          Dim toLocationWorking As String = Path.Combine(APP_PATH, MOVE_DIR, sNewName)
           If AppSettings.General.CopyNotRename = False Then
             Rename(fromLocation, toLocationWorking)
           Else
@@ -184,7 +184,7 @@ Public Class frmMain
       lblStatus.Text = " Transfering Files ..."
       iStartingNumber = prgStatus.Minimum
       For iRowNumber As Integer = 0 To iLastNumber
-        Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstAfter.Items(iRowNumber).ToString)
+        Dim fromLocation As String = Path.Combine(APP_PATH, MOVE_DIR, lstAfter.Items(iRowNumber).ToString)
         Dim toLocationNormal As String = ""
 
         If AppSettings.General.CopyNotRename = False Then
@@ -251,7 +251,7 @@ Public Class frmMain
       For iRowNumber As Integer = 0 To iLastNumber
         Dim fromLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstAfter.Items(iRowNumber).ToString)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
-          Dim toLocation As String = Path.Combine(APP_PATH, "Working", lstBefore.Items(iRowNumber).ToString)
+          Dim toLocation As String = Path.Combine(APP_PATH, MOVE_DIR, lstBefore.Items(iRowNumber).ToString)
 
           Rename(fromLocation, toLocation)
           ShowProgress(iRowNumber + 1, " Undoing " + NumberMethods.CInteger(((iRowNumber * 100) / iLastNumber)).ToString + "%")
@@ -260,7 +260,7 @@ Public Class frmMain
 
       lblStatus.Text = " Transfering Files ..."
       For iRowNumber As Integer = 0 To iLastNumber
-        Dim fromLocation As String = Path.Combine(APP_PATH, "Working", lstBefore.Items(iRowNumber).ToString)
+        Dim fromLocation As String = Path.Combine(APP_PATH, MOVE_DIR, lstBefore.Items(iRowNumber).ToString)
         If BooleanMethods.VerifyFilePath(fromLocation) Then
           Dim toLocation As String = Path.Combine(lstSelectedPath.Tag.ToString, lstBefore.Items(iRowNumber).ToString)
           ' An existing file is never overwritten; the file then keeps its new name.
@@ -295,11 +295,11 @@ Public Class frmMain
   Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
     Try
       ' Answering No reports "Operation cancelled." through the error box.
-      If MessageBox.Show(Me, "Are you sure you want to reset the form to the original (blank) settings?", "Verify", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Throw New Exception("Operation cancelled.")
+      If MessageBox.Show(Me, Msg.AreYouSureFormReset, "Verify", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Throw New Exception(Msg.OperationCancelled)
 
       lstSelectedPath.Items.Clear()
       ' Only the visible fields are reset; saved settings and the folder in Tag are unchanged.
-      txtNewFilename.Text = "Sample-"
+      txtNewFilename.Text = DEFAULT_FILENAME
       txtCopyTo.Text = ""
       Beep()
 
