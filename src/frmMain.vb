@@ -386,8 +386,8 @@ Public Class frmMain
     Try
       ' A missing folder leaves the list and the controls exactly as they were.
       If BooleanMethods.VerifyDirectory(sDirectory) Then
-        Dim diTargetDirectoryName0 As New DirectoryInfo(sDirectory)
-        Dim aryFiles() As FileInfo = diTargetDirectoryName0.GetFiles
+        Dim diSelectedDirectory As New DirectoryInfo(sDirectory)
+        Dim aryFiles() As FileInfo = diSelectedDirectory.GetFiles
 
         lstSelectedPath.Items.Clear()
 
@@ -401,7 +401,7 @@ Public Class frmMain
           End If
         Next
 
-        ToolTip1.SetToolTip(lstSelectedPath, " Selected Folder:  " + diTargetDirectoryName0.FullName + " ")
+        ToolTip1.SetToolTip(lstSelectedPath, " Selected Folder:  " + diSelectedDirectory.FullName + " ")
 
         lblFileCount.Text = "File Count: " + lstSelectedPath.Items.Count.ToString
 

@@ -9,23 +9,23 @@ Public Class frmSettings
             m_bFormLoading = True
 
             ' Declare the variables
-            Dim ctl As GeneralSettings = AppSettings.General
+            Dim oGeneral As GeneralSettings = AppSettings.General
 
-            chkLowercaseExtensions.Checked = ctl.LowerCaseExtension
-            chkPadNumbers.Checked = ctl.PadNumbers
-            chkCopyNotRename.Checked = ctl.CopyNotRename
-            chkUseHighlighted.Checked = ctl.UseHighlightedFile
-            chkOpenTargetFolder.Checked = ctl.OpenTargetFolderAfterRename
+            chkLowercaseExtensions.Checked = oGeneral.LowerCaseExtension
+            chkPadNumbers.Checked = oGeneral.PadNumbers
+            chkCopyNotRename.Checked = oGeneral.CopyNotRename
+            chkUseHighlighted.Checked = oGeneral.UseHighlightedFile
+            chkOpenTargetFolder.Checked = oGeneral.OpenTargetFolderAfterRename
 
             ' The array order must match the numbers of NumberingMethod, since GetNumber's result
             ' indexes it directly; a number outside 0 to 2 throws and is reported by the Catch
             ' below.
             Dim RadioButtons = New RadioButton() {optStartMode0, optStartMode1, optStartMode2}
-            Dim index As Integer = ctl.NumberingMethod.GetNumber
+            Dim index As Integer = oGeneral.NumberingMethod.GetNumber
             RadioButtons(index).Checked = True
 
             ' Clean up
-            ctl = Nothing
+            oGeneral = Nothing
         Catch ex As Exception
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
@@ -42,23 +42,23 @@ Public Class frmSettings
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
             ' Declare the variables
-            Dim ctl As GeneralSettings = AppSettings.General
+            Dim oGeneral As GeneralSettings = AppSettings.General
 
             ' These assignments change the shared AppSettings.General values before saving, so they
             ' stay changed in memory even if the save fails.
-            ctl.LowerCaseExtension = chkLowercaseExtensions.Checked
-            ctl.PadNumbers = chkPadNumbers.Checked
-            ctl.CopyNotRename = chkCopyNotRename.Checked
-            ctl.UseHighlightedFile = chkUseHighlighted.Checked
-            ctl.OpenTargetFolderAfterRename = chkOpenTargetFolder.Checked
+            oGeneral.LowerCaseExtension = chkLowercaseExtensions.Checked
+            oGeneral.PadNumbers = chkPadNumbers.Checked
+            oGeneral.CopyNotRename = chkCopyNotRename.Checked
+            oGeneral.UseHighlightedFile = chkUseHighlighted.Checked
+            oGeneral.OpenTargetFolderAfterRename = chkOpenTargetFolder.Checked
 
             ' If no option is checked, NumberingMethod keeps its previous value.
-            If optStartMode0.Checked Then ctl.NumberingMethod = NumberingStartMethod.StartAtZero
-            If optStartMode1.Checked Then ctl.NumberingMethod = NumberingStartMethod.StartAtOne
-            If optStartMode2.Checked Then ctl.NumberingMethod = NumberingStartMethod.AskForStartValue
+            If optStartMode0.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.StartAtZero
+            If optStartMode1.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.StartAtOne
+            If optStartMode2.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.AskForStartValue
 
             ' Clean up
-            ctl = Nothing
+            oGeneral = Nothing
 
             ' Save the configuration file
             Dim oResult As ReturnStructure = SaveJsonSettings()

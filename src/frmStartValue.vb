@@ -33,7 +33,7 @@ Friend Class frmStartValue
     Close()
   End Sub
 
-  Private Sub txtStartNumber_KeyDown(sender As Object, e As KeyEventArgs) Handles nudStartValue.KeyDown
+  Private Sub nudStartValue_KeyDown(sender As Object, e As KeyEventArgs) Handles nudStartValue.KeyDown
     Watcher_EnterTabsToNextControl(e)
   End Sub
 
