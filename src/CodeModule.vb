@@ -71,22 +71,18 @@ Public Module CodeModule
 #End Region
 
 #Region "Assembly Attributes"
-	' Using reflection to get the information from the AssemblyInfo.prog.vb file of the project.
+	' Using reflection to get the information from the assembly attributes of the project.
 	Public Function GetCompanyName() As String
-		Dim sReturn As String = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).CompanyName
-		Return sReturn
+		Return FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).CompanyName
 	End Function
 	Public Function GetProductName() As String
-		Dim sReturn As String = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).ProductName
-		Return sReturn
+		Return FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).ProductName
 	End Function
 	Public Function GetProductDescription() As String
-		Dim sReturn As String = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).Comments
-		Return sReturn
+		Return FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).Comments
 	End Function
 	Public Function GetCopyright() As String
-		Dim sReturn As String = FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).LegalCopyright
-		Return sReturn
+		Return FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location).LegalCopyright
 	End Function
 
 	Public Function GetVersion(Optional VersionDepth As Integer = 2) As String

@@ -426,9 +426,7 @@ Public Class frmMain
   End Sub
 
   Private Sub SetCopyToStatus()
-    Dim bState As Boolean = AppSettings.General.CopyNotRename
-
-    btnCopyTo.Enabled = bState
+    btnCopyTo.Enabled = AppSettings.General.CopyNotRename
   End Sub
 
   Public Sub MakeSampleNewFilename()

@@ -23,9 +23,6 @@ Public Class frmSettings
             Dim RadioButtons = New RadioButton() {optStartMode0, optStartMode1, optStartMode2}
             Dim index As Integer = oGeneral.NumberingMethod.GetNumber
             RadioButtons(index).Checked = True
-
-            ' Clean up
-            oGeneral = Nothing
         Catch ex As Exception
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
@@ -56,9 +53,6 @@ Public Class frmSettings
             If optStartMode0.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.StartAtZero
             If optStartMode1.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.StartAtOne
             If optStartMode2.Checked Then oGeneral.NumberingMethod = NumberingStartMethod.AskForStartValue
-
-            ' Clean up
-            oGeneral = Nothing
 
             ' Save the configuration file
             Dim oResult As ReturnStructure = SaveJsonSettings()
